@@ -2,18 +2,17 @@ Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraEditors.Controls
 
 Imports System.IO
-Imports System.Data.OleDb
+Imports Mono.Data.Sqlite
 Imports System.Xml
 
 Public Class MainForm
 
     ''' <summary>
-    ''' One connection is shared by all queries. The Jet database DB.ent is read from the program
+    ''' One connection is shared by all queries. The SQLite database DB.ent is read from the program
     ''' folder.
     ''' </summary>
-    Dim connection As OleDb.OleDbConnection = New OleDb.OleDbConnection( _
-        "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & _
-        "\DB.ent; Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
+    Dim connection As SqliteConnection = New SqliteConnection( _
+        "Data Source=" & Path.Combine(Application.StartupPath, "DB.ent"))
     Dim dset As DataSet
 #Region "Events"
     ''' <summary>
@@ -61,9 +60,9 @@ Public Class MainForm
             listboxChannels.Items.Clear()
         End If
         Dim mytable As DataTable = New DataTable
-        ' OLE DB matches parameters by position, not by name, so the single ? takes the one value
+        ' SQLite binds the ? by position, not by name, so the single ? takes the one value
         ' added below. The category text must match the stored ItemCategory values.
-        Dim myadp As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter("SELECT ChannelName, ItemURL FROM Televisions WHERE ItemCategory=?", connection)
+        Dim myadp As SqliteDataAdapter = New SqliteDataAdapter("SELECT ChannelName, ItemURL FROM Televisions WHERE ItemCategory=?", connection)
         myadp.SelectCommand.Parameters.AddWithValue("@ItemCategory", cat)
         ' Fill opens the connection if it is closed and closes it again afterwards.
         myadp.Fill(mytable)
@@ -89,7 +88,7 @@ Public Class MainForm
             listboxChannels.Items.Clear()
         End If
         Dim mytable As DataTable = New DataTable
-        Dim myadp As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter("SELECT ChannelName, ItemURL FROM Televisions", connection)
+        Dim myadp As SqliteDataAdapter = New SqliteDataAdapter("SELECT ChannelName, ItemURL FROM Televisions", connection)
         myadp.Fill(mytable)
 
         RemoveHandler listboxChannels.SelectedIndexChanged, AddressOf listboxChannels_SelectedIndexChanged
@@ -449,8 +448,7 @@ Public Class MainForm
     ''' opens.
     ''' </summary>
     Private Sub LoadAffiliates()
-        Dim xmlReader As New System.Xml.XmlTextReader( _
-          "http://www.tvads.example/Advertisments/affiliates.xml")
+        Dim xmlReader As New System.Xml.XmlTextReader(My.Settings.AffiliatesUrl)
         ' With no resolver the reader does not fetch external DTDs or entities named in the feed.
         xmlReader.XmlResolver = Nothing
 

@@ -42,6 +42,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8765/affiliates.xml")>  _
+        Public ReadOnly Property AffiliatesUrl() As String
+            Get
+                Return CType(Me("AffiliatesUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
