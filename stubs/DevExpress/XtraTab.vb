@@ -30,19 +30,24 @@ Namespace DevExpress.XtraTab
         End Property
 
         Protected Overrides Sub OnSelecting(ByVal e As TabControlCancelEventArgs)
-            RaiseEvent SelectedPageChanging(Me, New TabPageChangedEventArgs)
+            If Not initializing Then RaiseEvent SelectedPageChanging(Me, New TabPageChangedEventArgs)
             MyBase.OnSelecting(e)
         End Sub
 
         Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
-            RaiseEvent SelectedPageChanged(Me, New TabPageChangedEventArgs)
+            If Not initializing Then RaiseEvent SelectedPageChanged(Me, New TabPageChangedEventArgs)
         End Sub
 
+        ' The designer's own setting up of the pages is no page change.
+        Private initializing As Boolean
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            initializing = True
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            initializing = False
         End Sub
     End Class
 
