@@ -81,7 +81,6 @@ Namespace DevExpress.XtraEditors
     End Class
 
     Public Enum SplitFixedPanel
-        None
         Panel1
         Panel2
     End Enum
@@ -104,7 +103,7 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Panel1 As New SplitGroupPanel
         Public ReadOnly Property Panel2 As New SplitGroupPanel
         Public Property Horizontal As Boolean = True
-        Public Property FixedPanel As SplitFixedPanel = SplitFixedPanel.Panel1
+        Public Property FixedPanel As SplitFixedPanel
         Public Property SplitterPosition As Integer
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
