@@ -29,7 +29,12 @@ Public Class MainForm
     Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DefaultLookAndFeel1.LookAndFeel.SkinName = findLookAndFeel()
         PopulateFavorites()
-        LoadAffiliates()
+        Try
+            LoadAffiliates()
+        Catch wEx As Net.WebException
+            ' Without the sponsor feed the drop-down stays empty, no banner is shown and the rotator stays off.
+            Exit Sub
+        End Try
         ' The handler is attached only after the data source is bound, so binding starts no
         ' download. The ItemIndex assignment below then fires it for the first banner.
         AddHandler cmbAffiliate.EditValueChanged, AddressOf cmbAffiliate_EditValueChanged

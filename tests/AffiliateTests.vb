@@ -36,6 +36,18 @@ Public Class AffiliateTests
     End Sub
 
     <Fact>
+    Sub WithoutTheFeedTheWindowOpensWithNoBanners()
+        Using server As New FeedServer({"w10"})
+            Global.EntertainmentTV.My.MySettings.Default("AffiliatesUrl") = Global.EntertainmentTV.My.Settings.AffiliatesUrl.Replace("feed.xml", "500")
+            Using form As MainForm = Open(False)
+                Assert.True(form.Visible)
+                Assert.Empty(DropDown(form).Items)
+                Assert.False(form.tmrRotatorBanner.Enabled)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Sub AClickOnABannerWhoseUrlIsNotHttpDoesNothing()
         Using server As New FeedServer({"w10", "w20"}, {"offer.html", "ftp://localhost/offer"}), form As MainForm = Open()
             Dim click As Reflection.MethodInfo = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)

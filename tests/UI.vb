@@ -16,11 +16,11 @@ Module UI
         mono_runtime_set_main_args(1, {Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EntertainmentTV.exe")})
     End Sub
 
-    ''' <summary>Shows a new MainForm, as the program does at start, and waits for its first banner.</summary>
-    Function Open() As MainForm
+    ''' <summary>Shows a new MainForm, as the program does at start, and waits for its first banner if one is due.</summary>
+    Function Open(Optional ByVal bannerDue As Boolean = True) As MainForm
         Dim form As New MainForm
         form.Show()
-        Assert.True(WaitFor(Function() form.pbAffiliate.Image IsNot Nothing))
+        If bannerDue Then Assert.True(WaitFor(Function() form.pbAffiliate.Image IsNot Nothing))
         Return form
     End Function
 
