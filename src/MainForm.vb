@@ -419,32 +419,35 @@ Public Class MainForm
                 ms = Nothing
             End If
         Catch wEx As Net.WebException
-            'And finally I will add a check for web exceptions.  If the response code is a 404-Not Found
-            'we can do something about it.
-            If TypeOf (wEx.Response) Is Net.HttpWebResponse AndAlso DirectCast(wEx.Response, Net.HttpWebResponse).StatusCode = Net.HttpStatusCode.NotFound Then
-                ' Every failure branch steps count down by one and selects the item that count pointed
-                ' at, the one below the failed banner. Stepping first keeps the fresh attempt, whose own
-                ' failure may come at once on another thread, from reading the old count. This raises
-                ' EditValueChanged and starts a fresh attempt with the next banner down the list.
-                count -= 1
-                'set the combobox selected index to that index.  In theory that should cause an event to fire basesd on the change
-                'of the current value.
-                cmbAffiliate.ItemIndex = count + 1
-            ElseIf wEx.Response Is Nothing Then
-                count -= 1
-                cmbAffiliate.ItemIndex = count + 1
-                'This one occurs if the client is not connected.  In the try sub above we receive an exception containing the message
-                'the remote name could not be resolved
-            ElseIf TypeOf (wEx.Response) Is Net.HttpWebResponse AndAlso DirectCast(wEx.Response, Net.HttpWebResponse).StatusCode = Net.HttpStatusCode.InternalServerError Then
-                count -= 1
-                cmbAffiliate.ItemIndex = count + 1
-            Else
-                ' Only other web errors are shown to the user. Not-found, server errors and
-                ' failures with no response at all move on quietly.
-                MessageBox.Show(wEx.Message)
-                count -= 1
-                cmbAffiliate.ItemIndex = count + 1
-            End If
+            ' The failure is dealt with on the UI thread, which owns the drop-down and the message box
+            ' and is the only thread to change count.
+            Me.BeginInvoke(New MethodInvoker(Sub()
+                'And finally I will add a check for web exceptions.  If the response code is a 404-Not Found
+                'we can do something about it.
+                If TypeOf (wEx.Response) Is Net.HttpWebResponse AndAlso DirectCast(wEx.Response, Net.HttpWebResponse).StatusCode = Net.HttpStatusCode.NotFound Then
+                    ' Every failure branch steps count down by one and selects the item that count pointed
+                    ' at, the one below the failed banner. This raises EditValueChanged and starts a fresh
+                    ' attempt with the next banner down the list.
+                    count -= 1
+                    'set the combobox selected index to that index.  In theory that should cause an event to fire basesd on the change
+                    'of the current value.
+                    cmbAffiliate.ItemIndex = count + 1
+                ElseIf wEx.Response Is Nothing Then
+                    count -= 1
+                    cmbAffiliate.ItemIndex = count + 1
+                    'This one occurs if the client is not connected.  In the try sub above we receive an exception containing the message
+                    'the remote name could not be resolved
+                ElseIf TypeOf (wEx.Response) Is Net.HttpWebResponse AndAlso DirectCast(wEx.Response, Net.HttpWebResponse).StatusCode = Net.HttpStatusCode.InternalServerError Then
+                    count -= 1
+                    cmbAffiliate.ItemIndex = count + 1
+                Else
+                    ' Only other web errors are shown to the user. Not-found, server errors and
+                    ' failures with no response at all move on quietly.
+                    MessageBox.Show(wEx.Message)
+                    count -= 1
+                    cmbAffiliate.ItemIndex = count + 1
+                End If
+            End Sub))
 
         End Try
     End Sub

@@ -32,6 +32,12 @@ Public Class AffiliateTests
         Using server As New FeedServer({"404", "w10", "w20", "closed", "500"}), form As MainForm = Open()
             Assert.Equal(20, form.pbAffiliate.Image.Width)
             Assert.Equal({"feed.xml", "404", "500", "w20"}, server.Requests)
+            ' The drop-down is changed on the thread that owns it, also by a failed download.
+            Dim threads As New List(Of Integer)
+            AddHandler form.cmbAffiliate.EditValueChanged, Sub() threads.Add(Threading.Thread.CurrentThread.ManagedThreadId)
+            form.cmbAffiliate.ItemIndex = 0
+            Assert.True(WaitFor(Function() form.pbAffiliate.Image.Width = 10))
+            Assert.Equal({Threading.Thread.CurrentThread.ManagedThreadId, Threading.Thread.CurrentThread.ManagedThreadId}, threads)
         End Using
     End Sub
 
