@@ -504,6 +504,8 @@ Public Class MainForm
     ''' up exit.
     ''' </summary>
     Private Sub cmbAffiliate_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Failed downloads that run past the first banner clear the choice: there is nothing to load.
+        If cmbAffiliate.EditValue Is Nothing Then Exit Sub
         'start a new thread and call the function above
         Dim thread As New System.Threading. _
              Thread(AddressOf LoadImage)
@@ -548,8 +550,8 @@ Public Class MainForm
         End If
         'Reset counter back to affiliate count - 1
         If count < 0 Then
-            ' This is checked on every tick, so a count pushed below zero here or by a failed
-            ' download is back in range before the next change.
+            ' This is checked on every tick, so a count pushed below zero here or by failed
+            ' downloads (which then leave no banner chosen) is back in range before the next change.
             count = CType(cmbAffiliate.Properties.DataSource, System.ComponentModel.IListSource).GetList.Count - 1
         End If
     End Sub
