@@ -413,10 +413,14 @@ Public Class MainForm
                 Exit Sub
             Else
                 ' The stream is not closed here, because a Bitmap made from a stream reads from it
-                ' for as long as the image lives. Clearing the field only readies the next
-                ' download.
-                Me.pbAffiliate.Image = New System.Drawing.Bitmap(ms)
+                ' for as long as the image lives. The field is cleared before the Bitmap is made, so
+                ' that bytes that are no image are not tried again by the next load but fetched anew.
+                ' The banner that is replaced is disposed.
+                Dim bytes As IO.MemoryStream = ms
                 ms = Nothing
+                Dim shown As System.Drawing.Image = Me.pbAffiliate.Image
+                Me.pbAffiliate.Image = New System.Drawing.Bitmap(bytes)
+                If shown IsNot Nothing Then shown.Dispose()
             End If
         Catch wEx As Net.WebException
             ' The failure is dealt with on the UI thread, which owns the drop-down and the message box
