@@ -566,7 +566,7 @@ Public Class MainForm
     ''' Because the selection is cleared, clicking the same favorite later still raises
     ''' SelectedIndexChanged.
     ''' </summary>
-    Private Sub XtraTabControl1_SelectedPageChanged1(ByVal sender As Object, ByVal e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles XtraTabControl1.SelectedPageChanged
+    Private Sub XtraTabControl1_SelectedPageChanged(ByVal sender As Object, ByVal e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles XtraTabControl1.SelectedPageChanged
         AddHandler listboxFavorites.SelectedIndexChanged, AddressOf listboxFavorites_SelectedIndexChanged
         If listboxFavorites.SelectedIndex >= 0 Then
             listboxFavorites.SelectedIndex = -1
@@ -578,7 +578,7 @@ Public Class MainForm
     ''' This fires before the page switch. The favorites handler is detached so that clearing the
     ''' selection here does not start playback.
     ''' </summary>
-    Private Sub XtraTabControl1_SelectedPageChanged(ByVal sender As Object, ByVal e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles XtraTabControl1.SelectedPageChanging
+    Private Sub XtraTabControl1_SelectedPageChanging(ByVal sender As Object, ByVal e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles XtraTabControl1.SelectedPageChanging
         RemoveHandler listboxFavorites.SelectedIndexChanged, AddressOf listboxFavorites_SelectedIndexChanged
         If listboxFavorites.SelectedIndex >= 0 Then
             listboxFavorites.SelectedIndex = -1
