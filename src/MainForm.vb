@@ -327,10 +327,9 @@ Public Class MainForm
             Dim channelURL As String
             ' SelectedItem is a DataRowView because the list is bound to a DataTable. ItemURL from
             ' Televisions is stored as ChannelURL.
-            Dim theSender As DataRowView = listboxChannels.SelectedItem
-            channelName = theSender.Item("ChannelName")
-            Dim theURL As DataRowView = listboxChannels.SelectedItem
-            channelURL = theURL.Item("ItemURL")
+            Dim selectedRow As DataRowView = listboxChannels.SelectedItem
+            channelName = selectedRow.Item("ChannelName")
+            channelURL = selectedRow.Item("ItemURL")
 
             ' Values go in by column order, name then URL. No duplicate check is made, so adding a
             ' channel twice stores two rows.
