@@ -309,8 +309,7 @@ Public Class MainForm
         ' ChannelName and ChannelURL columns. dset is kept as a field so submenuAddFavorite can
         ' append to the same table.
         dset.ReadXml(Path.Combine(Application.StartupPath, "Favorites.xml"))
-        Dim table As DataTable = New DataTable()
-        table = dset.Tables("Favorite")
+        Dim table As DataTable = dset.Tables("Favorite")
 
         'bind the data
         RemoveHandler listboxFavorites.SelectedIndexChanged, AddressOf listboxFavorites_SelectedIndexChanged
