@@ -46,7 +46,7 @@ Public Class MainForm
             cmbAffiliate.ItemIndex = 0
 
             'Now set counter to use when rotating picture
-            count = CType(cmbAffiliate.Properties.DataSource, System.ComponentModel.IListSource).GetList.Count - 1
+            count = itemCount - 1
 
             'Finally enable the timer
             tmrRotatorBanner.Enabled = True
