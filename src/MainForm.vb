@@ -209,8 +209,7 @@ Public Class MainForm
             Return result
         Else 'If no file exists, set black as deafult
             ' Without a saved file the skin is Black, not the Blue set in the designer.
-            result = "Black"
-            Return result
+            Return "Black"
         End If
     End Function
 
